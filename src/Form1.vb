@@ -7,7 +7,8 @@ Public Class Form1
         browser.Dock = DockStyle.Fill
         TabControl1.SelectedTab.Controls.Add(browser)
         LoginForm1.Show()
-        Me.Hide()
+        ' Hidden once it has been shown, so that it stays hidden until the login succeeds.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
     End Sub
 
     Private Sub ContextMenuStrip1_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
