@@ -36,7 +36,7 @@ Public Class browser
     ''' that moment.
     ''' </summary>
     Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
-        Form1.TabControl1.SelectedTab.Text = WebBrowser1.DocumentTitle
+        Form1.TabControl1.SelectedTab.Text = WebBrowser1.Document.Title
         Dim bmp As Image
         Try
             ' The icon is always requested over plain http from the host root, whatever scheme the
