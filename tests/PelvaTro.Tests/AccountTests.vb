@@ -44,6 +44,16 @@ Public Class AccountTests
     End Sub
 
     <Fact>
+    Public Sub TheAccountAndTheHomePageLastFromOneRunToTheNext()
+        Settings.User = "bob"
+        Settings.Pass = "secret"
+        Settings.Save()
+        Dim nextRun As New PelvaTro.My.MySettings()
+        Assert.Equal({"bob", "secret", "http://www.google.com"}, {nextRun.User, nextRun.Pass, nextRun.Homepage})
+        IO.Directory.Delete(DataFolder, True)
+    End Sub
+
+    <Fact>
     Public Sub CreateAccountStaysHiddenWhenAnAccountExists()
         Settings.User = "ann"
         Forms.LoginForm1.Show()
@@ -82,8 +92,9 @@ Public Class AccountTests
 
     <Fact>
     Public Sub PropertiesShowsTheHomePageAndSavesAChange()
+        Settings.Homepage = "http://www.example.org/"
         Start().PropertiesToolStripMenuItem.PerformClick()
-        Assert.Equal("http://www.google.com", Forms.Properties.TextBox1.Text)
+        Assert.Equal("http://www.example.org/", Forms.Properties.TextBox1.Text)
         Forms.Properties.TextBox1.Text = "http://127.0.0.1/a.html"
         Forms.Properties.Button1.PerformClick()
         Assert.Equal("http://127.0.0.1/a.html", Settings.Homepage)

@@ -6,6 +6,13 @@
 Public MustInherit Class ProgramTest
     Implements IDisposable
 
+    Protected Shared ReadOnly DataFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "PelvaTro.Tests")
+
+    Shared Sub New()
+        ' The settings file goes to a folder of the tests' own, not the user's.
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", DataFolder)
+    End Sub
+
     Friend ReadOnly Property Forms As PelvaTro.My.MyProject.MyForms
         Get
             Return PelvaTro.My.MyProject.Forms
