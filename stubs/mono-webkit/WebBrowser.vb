@@ -144,6 +144,7 @@ Namespace Mono.WebKit
         Public Sub [Stop]()
             Threading.Interlocked.Increment(latest)
             Stand.Raise("StatusChanged", New StatusChangedEventArgs("Stopped", 0))
+            Stand.Raise("ProgressChanged", New ProgressChangedEventArgs(0, 100))
         End Sub
 
         Public ReadOnly Property CanGoBack As Boolean
