@@ -47,9 +47,13 @@ Public Class AccountTests
     Public Sub TheAccountAndTheHomePageLastFromOneRunToTheNext()
         Settings.User = "bob"
         Settings.Pass = "secret"
+        Settings.Answer = "rex"
         Settings.Save()
+        Dim stored As String = IO.File.ReadAllText(IO.Path.Combine(DataFolder, "PelvaTro", "settings.xml"))
+        Assert.DoesNotContain("secret", stored)
+        Assert.DoesNotContain("rex", stored)
         Dim nextRun As New PelvaTro.My.MySettings()
-        Assert.Equal({"bob", "secret", "http://www.google.com"}, {nextRun.User, nextRun.Pass, nextRun.Homepage})
+        Assert.Equal({"bob", "secret", "rex", "http://www.google.com"}, {nextRun.User, nextRun.Pass, nextRun.Answer, nextRun.Homepage})
         IO.Directory.Delete(DataFolder, True)
     End Sub
 
