@@ -42,12 +42,14 @@ Public Class browser
             ' The icon is always requested over plain http from the host root, whatever scheme the
             ' page itself used.
             Dim req As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://" + WebBrowser1.Document.Url.Host.ToString() + "/favicon.ico")
-            Dim resp As System.Net.HttpWebResponse = req.GetResponse()
-            Dim stream As IO.Stream = resp.GetResponseStream()
-            ' Any failure here ends the handler before the image list is touched, so the tab keeps
-            ' its previous icon while its title is already updated. Failures include no host, no
-            ' icon file, or data that is not an image.
-            bmp = System.Drawing.Image.FromStream(stream)
+            ' The response is closed once the image is read, so that its connection is free for the next request.
+            Using resp As System.Net.HttpWebResponse = req.GetResponse()
+                Dim stream As IO.Stream = resp.GetResponseStream()
+                ' Any failure here ends the handler before the image list is touched, so the tab keeps
+                ' its previous icon while its title is already updated. Failures include no host, no
+                ' icon file, or data that is not an image.
+                bmp = System.Drawing.Image.FromStream(stream)
+            End Using
         Catch ex As Exception
             Exit Sub
         End Try

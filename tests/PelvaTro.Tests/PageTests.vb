@@ -24,6 +24,7 @@ Public Class PageTests
                     Hits.AddOrUpdate(path, 1, Function(k, n) n + 1)
                     If path = "/slow.html" Then Threading.Thread.Sleep(2000)
                     Dim body As Byte() = If(path = "/favicon.ico", icon.ToArray(), Text.Encoding.UTF8.GetBytes("<html><head><title>Title of " & path & "</title></head></html>"))
+                    context.Response.ContentLength64 = body.Length
                     context.Response.OutputStream.Write(body, 0, body.Length)
                     context.Response.Close()
                 Loop
@@ -67,6 +68,10 @@ Public Class PageTests
         Assert.Equal("Title of /a.html", Forms.Form1.TabControl1.SelectedTab.Text)
         Assert.Equal(icons + 1, Forms.Form1.ImageList1.Images.Count)
         Assert.Equal(icons, Forms.Form1.TabControl1.SelectedTab.ImageIndex)
+        ' More pages from the same host still get their icons.
+        Assert.True(Go(page, "127.0.0.1/b.html"))
+        Assert.True(Go(page, "127.0.0.1/c.html"))
+        Assert.Equal(icons + 3, Forms.Form1.ImageList1.Images.Count)
     End Sub
 
     <Fact>
