@@ -27,7 +27,14 @@ Public Class Form1
     End Sub
 
     Private Sub CloseTabToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseTabToolStripMenuItem.Click
-        TabControl1.TabPages.Remove(TabControl1.SelectedTab)
+        ' With no tab left there is none to close. The focus moves to the tab control first: Mono's TabControl fails
+        ' when the last tab is removed with the focus in it.
+        Dim closing As TabPage = TabControl1.SelectedTab
+        If closing IsNot Nothing Then
+            TabControl1.Focus()
+            TabControl1.TabPages.Remove(closing)
+            closing.Dispose()
+        End If
         TabControl1.SelectedIndex = TabControl1.TabCount - 1
     End Sub
 

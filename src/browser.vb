@@ -239,9 +239,13 @@ Public Class browser
     End Sub
 
     Private Sub DeleteTabToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles DeleteTabToolStripMenuItem1.Click
-        ' Removes the selected tab, then selects the last one left. With 3 tabs, closing any of
-        ' them leaves 2 and selects index 1. Closing the only tab sets the index to -1.
-        Form1.TabControl1.TabPages.Remove(Form1.TabControl1.SelectedTab)
+        ' Removes and disposes the selected tab, then selects the last one left. With 3 tabs, closing any of
+        ' them leaves 2 and selects index 1. Closing the only tab sets the index to -1. The focus moves to
+        ' the tab control first: Mono's TabControl fails when the last tab is removed with the focus in it.
+        Dim closing As TabPage = Form1.TabControl1.SelectedTab
+        Form1.TabControl1.Focus()
+        Form1.TabControl1.TabPages.Remove(closing)
+        closing.Dispose()
         Form1.TabControl1.SelectedIndex = Form1.TabControl1.TabCount - 1
 
     End Sub
@@ -307,7 +311,10 @@ Public Class browser
     ''' index to -1.
     ''' </summary>
     Private Sub DeleteTabToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DeleteTabToolStripMenuItem.Click
-        Form1.TabControl1.TabPages.Remove(Form1.TabControl1.SelectedTab)
+        Dim closing As TabPage = Form1.TabControl1.SelectedTab
+        Form1.TabControl1.Focus()
+        Form1.TabControl1.TabPages.Remove(closing)
+        closing.Dispose()
         Form1.TabControl1.SelectedIndex = Form1.TabControl1.TabCount - 1
 
     End Sub

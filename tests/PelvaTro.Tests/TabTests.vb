@@ -40,5 +40,13 @@ Public Class TabTests
             Assert.DoesNotContain(closing, tabs.TabPages.Cast(Of TabPage))
             Assert.Equal(count - 2, tabs.SelectedIndex)
         Next
+        ' The last tab, while its address box has the focus.
+        For Each item As Func(Of ToolStripMenuItem) In {Function() Forms.Form1.CloseTabToolStripMenuItem, Function() Page().DeleteTabToolStripMenuItem1, Function() Page().DeleteTabToolStripMenuItem}
+            tabs.SelectedIndex = tabs.TabCount - 1
+            Page().ComboBox1.Focus()
+            Dim count As Integer = tabs.TabCount
+            item().PerformClick()
+            Assert.Equal(count - 1, tabs.TabCount)
+        Next
     End Sub
 End Class
