@@ -41,14 +41,13 @@ Public Class browser
         Try
             ' The icon is always requested over plain http from the host root, whatever scheme the
             ' page itself used.
-            Dim req As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://" + WebBrowser1.Document.Url.Host.ToString() + "/favicon.ico")
+            Dim req As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://" + WebBrowser1.Document.Url.Host + "/favicon.ico")
             ' The response is closed once the image is read, so that its connection is free for the next request.
             Using resp As System.Net.HttpWebResponse = req.GetResponse()
-                Dim stream As IO.Stream = resp.GetResponseStream()
                 ' Any failure here ends the handler before the image list is touched, so the tab keeps
                 ' its previous icon while its title is already updated. Failures include no host, no
                 ' icon file, or data that is not an image.
-                bmp = System.Drawing.Image.FromStream(stream)
+                bmp = System.Drawing.Image.FromStream(resp.GetResponseStream())
             End Using
         Catch ex As Exception
             Exit Sub
@@ -67,9 +66,9 @@ Public Class browser
     End Sub
 
     Private Sub WebBrowser1_ProgressChanged(sender As Object, e As WebBrowserProgressChangedEventArgs) Handles WebBrowser1.ProgressChanged
-        ' The bar's default range is 0 to 100, and a value outside it throws. Out-of-range reports
+        ' A value outside the bar's range (0 to 100 by default) throws. Out-of-range reports
         ' are skipped, so the bar keeps its last value.
-        If e.CurrentProgress >= 0 And e.CurrentProgress <= 100 Then
+        If e.CurrentProgress >= ToolStripProgressBar1.Minimum And e.CurrentProgress <= ToolStripProgressBar1.Maximum Then
             ToolStripProgressBar1.Value = e.CurrentProgress
         End If
         ToolStripStatusLabel1.Text = WebBrowser1.StatusText
