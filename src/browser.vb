@@ -197,18 +197,18 @@ Public Class browser
 
     Private Sub AddTabToolStripMenuItem_Click(sender As Object, e As EventArgs)
         ' Builds a new tab hosting a fresh page, which starts at the Url set in the designer.
-        Dim t As New browser
-        Dim tp As New TabPage()
+        Dim newBrowser As New browser
+        Dim newTabPage As New TabPage()
         ' A form must stop being top level before it can be added to another control's Controls;
         ' otherwise the add throws.
-        t.TopLevel = False
-        t.Visible = True
+        newBrowser.TopLevel = False
+        newBrowser.Visible = True
         ' Fill makes the page resize with its tab.
-        t.Dock = DockStyle.Fill
-        Form1.TabControl1.TabPages.Add(tp)
-        tp.Controls.Add(t)
+        newBrowser.Dock = DockStyle.Fill
+        Form1.TabControl1.TabPages.Add(newTabPage)
+        newTabPage.Controls.Add(newBrowser)
         ' Selecting the new tab brings it to the front at once.
-        Form1.TabControl1.SelectedTab = tp
+        Form1.TabControl1.SelectedTab = newTabPage
 
     End Sub
 
@@ -280,14 +280,14 @@ Public Class browser
     ''' step.
     ''' </summary>
     Private Sub AddTabToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles AddTabToolStripMenuItem1.Click
-        Dim t As New browser
-        Dim tp As New TabPage()
-        t.TopLevel = False
-        t.Visible = True
-        t.Dock = DockStyle.Fill
-        Form1.TabControl1.TabPages.Add(tp)
-        tp.Controls.Add(t)
-        Form1.TabControl1.SelectedTab = tp
+        Dim newBrowser As New browser
+        Dim newTabPage As New TabPage()
+        newBrowser.TopLevel = False
+        newBrowser.Visible = True
+        newBrowser.Dock = DockStyle.Fill
+        Form1.TabControl1.TabPages.Add(newTabPage)
+        newTabPage.Controls.Add(newBrowser)
+        Form1.TabControl1.SelectedTab = newTabPage
     End Sub
 
     ''' <summary>
@@ -295,14 +295,14 @@ Public Class browser
     ''' step.
     ''' </summary>
     Private Sub AddTabToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles AddTabToolStripMenuItem.Click
-        Dim t As New browser
-        Dim tp As New TabPage()
-        t.TopLevel = False
-        t.Visible = True
-        t.Dock = DockStyle.Fill
-        Form1.TabControl1.TabPages.Add(tp)
-        tp.Controls.Add(t)
-        Form1.TabControl1.SelectedTab = tp
+        Dim newBrowser As New browser
+        Dim newTabPage As New TabPage()
+        newBrowser.TopLevel = False
+        newBrowser.Visible = True
+        newBrowser.Dock = DockStyle.Fill
+        Form1.TabControl1.TabPages.Add(newTabPage)
+        newTabPage.Controls.Add(newBrowser)
+        Form1.TabControl1.SelectedTab = newTabPage
     End Sub
 
     ''' <summary>
