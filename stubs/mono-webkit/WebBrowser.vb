@@ -6,19 +6,19 @@ Namespace Mono.WebKit
     ''' <summary>
     ''' The class that Mono asks for by name. Visual Basic can't declare an event whose handler returns a value, as
     ''' IWebBrowser.CreateNewWindow is, so no Visual Basic class can implement IWebBrowser: creating this one gives a
-    ''' Stand that answers IWebBrowser and INavigation with the members of an Engine.
+    ''' proxy that answers IWebBrowser and INavigation with the members of an Engine.
     ''' </summary>
-    <Made()>
+    <EngineProxy()>
     Public Class WebBrowser
         Inherits ContextBoundObject
     End Class
 
     <AttributeUsage(AttributeTargets.Class)>
-    Public Class MadeAttribute
+    Public Class EngineProxyAttribute
         Inherits ProxyAttribute
 
         Public Overrides Function CreateInstance(serverType As Type) As MarshalByRefObject
-            Return New Stand(New Engine(), GetType(IWebBrowser)).GetTransparentProxy()
+            Return New InterfaceProxy(New Engine(), GetType(IWebBrowser)).GetTransparentProxy()
         End Function
     End Class
 
@@ -26,7 +26,7 @@ Namespace Mono.WebKit
     ''' Answers each call of a Mono.WebBrowser interface with the public member of its target that has the same name
     ''' and parameter types; keeps the handlers of the events; answers all else with an empty value.
     ''' </summary>
-    Public Class Stand
+    Public Class InterfaceProxy
         Inherits RealProxy
         Implements IRemotingTypeInfo
 
@@ -36,7 +36,7 @@ Namespace Mono.WebKit
         Public Sub New(target As Object, type As Type)
             MyBase.New(type)
             Me.target = target
-            If TypeOf target Is Engine Then CType(target, Engine).Stand = Me
+            If TypeOf target Is Engine Then CType(target, Engine).Proxy = Me
         End Sub
 
         Public Sub Raise(name As String, e As EventArgs)
@@ -81,7 +81,7 @@ Namespace Mono.WebKit
     ''' The engine's work behind IWebBrowser and INavigation.
     ''' </summary>
     Public Class Engine
-        Public Stand As Stand
+        Public Proxy As InterfaceProxy
         Private control As Control
         Private current As IDocument
         Private ReadOnly history As New List(Of String)
@@ -96,7 +96,7 @@ Namespace Mono.WebKit
 
         Public ReadOnly Property Navigation As INavigation
             Get
-                Return Stand.GetTransparentProxy()
+                Return Proxy.GetTransparentProxy()
             End Get
         End Property
 
@@ -143,8 +143,8 @@ Namespace Mono.WebKit
 
         Public Sub [Stop]()
             Threading.Interlocked.Increment(latest)
-            Stand.Raise("StatusChanged", New StatusChangedEventArgs("Stopped", 0))
-            Stand.Raise("ProgressChanged", New ProgressChangedEventArgs(0, 100))
+            Proxy.Raise("StatusChanged", New StatusChangedEventArgs("Stopped", 0))
+            Proxy.Raise("ProgressChanged", New ProgressChangedEventArgs(0, 100))
         End Sub
 
         Public ReadOnly Property CanGoBack As Boolean
@@ -167,9 +167,9 @@ Namespace Mono.WebKit
 
         Private Sub Start(url As String)
             Dim load As Integer = Threading.Interlocked.Increment(latest)
-            Stand.Raise("LoadStarted", New LoadStartedEventArgs(url, ""))
-            Stand.Raise("StatusChanged", New StatusChangedEventArgs("Loading " & url, 0))
-            Stand.Raise("ProgressChanged", New ProgressChangedEventArgs(0, 100))
+            Proxy.Raise("LoadStarted", New LoadStartedEventArgs(url, ""))
+            Proxy.Raise("StatusChanged", New StatusChangedEventArgs("Loading " & url, 0))
+            Proxy.Raise("ProgressChanged", New ProgressChangedEventArgs(0, 100))
             Threading.ThreadPool.QueueUserWorkItem(Sub() Fetch(url, load))
         End Sub
 
@@ -180,7 +180,7 @@ Namespace Mono.WebKit
             Try
                 Using response As Net.WebResponse = Net.WebRequest.Create(url).GetResponse()
                     reached = response.ResponseUri.AbsoluteUri
-                    Post(Sub() If load = latest Then Stand.Raise("ProgressChanged", New ProgressChangedEventArgs(50, 100)))
+                    Post(Sub() If load = latest Then Proxy.Raise("ProgressChanged", New ProgressChangedEventArgs(50, 100)))
                     html = New IO.StreamReader(response.GetResponseStream()).ReadToEnd()
                 End Using
             Catch ex As System.Exception
@@ -193,11 +193,11 @@ Namespace Mono.WebKit
             If load <> latest Then Return
             history(index) = reached
             Dim title As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(html, "<title[^>]*>(.*?)</title>", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
-            current = New Stand(New Page(reached, Net.WebUtility.HtmlDecode(title.Groups(1).Value).Trim()), GetType(IDocument)).GetTransparentProxy()
-            Stand.Raise("LoadCommited", New LoadCommitedEventArgs(reached))
-            Stand.Raise("StatusChanged", New StatusChangedEventArgs("Done", 0))
-            Stand.Raise("ProgressChanged", New ProgressChangedEventArgs(100, 100))
-            Stand.Raise("LoadFinished", New LoadFinishedEventArgs(reached))
+            current = New InterfaceProxy(New Page(reached, Net.WebUtility.HtmlDecode(title.Groups(1).Value).Trim()), GetType(IDocument)).GetTransparentProxy()
+            Proxy.Raise("LoadCommited", New LoadCommitedEventArgs(reached))
+            Proxy.Raise("StatusChanged", New StatusChangedEventArgs("Done", 0))
+            Proxy.Raise("ProgressChanged", New ProgressChangedEventArgs(100, 100))
+            Proxy.Raise("LoadFinished", New LoadFinishedEventArgs(reached))
         End Sub
 
         Private Sub Post(action As MethodInvoker)
